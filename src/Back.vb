@@ -1,0 +1,3 @@
+Public Class Back
+
+End Class
