@@ -29,7 +29,7 @@ Public Class ConnecTied
             Case "Web"
                 Console.WriteLine("Web")
                 System.Diagnostics.Process.Start("http://www.tiles.example/home/")
-                My.Computer.Keyboard.SendKeys("F12", True)
+                My.Computer.Keyboard.SendKeys("{F12}", True)
                 ' Append is False, so the file holds only the latest mode.
                 My.Computer.FileSystem.WriteAllText(jarFile, "WebMode", False)
             Case "Photo"
@@ -42,9 +42,9 @@ Public Class ConnecTied
 
                 Console.WriteLine(jarPath)
                 ' Style 0 hides the window, and True blocks the UI thread until java exits, so
-                ' PaintMode is written only afterwards. "hello.jar" is resolved against the
-                ' current directory.
-                CreateObject("wscript.shell").RUN("java -jar hello.jar", 0, True)
+                ' PaintMode is written only afterwards. The jar is found by its full path beside
+                ' the program, whatever the current directory.
+                CreateObject("wscript.shell").RUN("java -jar """ + jarPath + """", 0, True)
                 My.Computer.FileSystem.WriteAllText(jarFile, "PaintMode", False)
             Case "Shopping"
                 Console.WriteLine("Shopping")

@@ -1,6 +1,7 @@
 ' Stand-in for Windows Script Host's shell object (ProgId WScript.Shell), which CreateObject
 ' reaches through COM on Windows. It holds only the member the program calls, Run, and really
-' runs the command line in the current directory.
+' runs the command line in the current directory. As MONO_IOMAP does for the program's own
+' paths, the Windows backslashes in the command line become this system's separator.
 <Runtime.InteropServices.ProgId("WScript.Shell")> _
 Public Class WScriptShell
 
@@ -9,7 +10,7 @@ Public Class WScriptShell
     ''' window. With waitOnReturn it waits and returns the exit code, else it returns 0.
     ''' </summary>
     Public Function Run(command As String, Optional windowStyle As Integer = 1, Optional waitOnReturn As Boolean = False) As Integer
-        Dim parts() As String = command.Trim().Split(New Char() {" "c}, 2)
+        Dim parts() As String = command.Replace("\"c, IO.Path.DirectorySeparatorChar).Trim().Split(New Char() {" "c}, 2)
         Dim info As New ProcessStartInfo(parts(0), If(parts.Length > 1, parts(1), ""))
         info.UseShellExecute = False
         info.CreateNoWindow = (windowStyle = 0)

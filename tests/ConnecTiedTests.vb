@@ -97,13 +97,34 @@ Public Class ConnecTiedTests
         End Using
     End Sub
 
+    ' The paint program writes to the standard output (descriptor 1) that it inherits.
+    Private Declare Function creat Lib "libc" (path As String, mode As Integer) As Integer
+    Private Declare Function dup Lib "libc" (descriptor As Integer) As Integer
+    Private Declare Function dup2 Lib "libc" (descriptor As Integer, target As Integer) As Integer
+    Private Declare Function close Lib "libc" (descriptor As Integer) As Integer
+
     <Fact>
-    Public Sub PaintRunsThePaintProgramAndThenWritesPaintMode()
+    Public Sub PaintRunsThePaintProgramBesideTheProgramFromAnyFolderAndThenWritesPaintMode()
+        File.Copy("hello.jar", Path.Combine(Application.StartupPath, "hello.jar"), True)
         File.WriteAllText(ioFile, "")
-        Using form As New ConnecTied()
-            RotateRight(form)
-            Assert.Equal("PaintMode", ClickCenter(form))
-            Global.WindowsApplication2.My.MyProject.Forms.Back.Close()
-        End Using
+        Dim output As String = Path.GetTempFileName()
+        Dim folder As String = Environment.CurrentDirectory
+        Dim saved As Integer = dup(1)
+        Dim captured As Integer = creat(output, &O644)
+        dup2(captured, 1)
+        Environment.CurrentDirectory = Path.GetTempPath()
+        Try
+            Using form As New ConnecTied()
+                RotateRight(form)
+                Assert.Equal("PaintMode", ClickCenter(form))
+                Global.WindowsApplication2.My.MyProject.Forms.Back.Close()
+            End Using
+        Finally
+            Environment.CurrentDirectory = folder
+            dup2(saved, 1)
+            close(saved)
+            close(captured)
+        End Try
+        Assert.Contains("paint program stand-in ran", File.ReadAllText(output))
     End Sub
 End Class
