@@ -15,7 +15,7 @@ Public Class ConnecTied
 
     Private Sub Center_Click(sender As Object, e As EventArgs) Handles Center.Click
 
-        Dim jarFile As String = Application.StartupPath + "\IO\IO.txt"
+        Dim ioFile As String = Application.StartupPath + "\IO\IO.txt"
         Dim jarPath As String = Application.StartupPath + "\hello.jar"
         ' TopMost passes to Back so that it shows above this form.
         TopMost = False
@@ -31,13 +31,13 @@ Public Class ConnecTied
                 System.Diagnostics.Process.Start("http://www.tiles.example/home/")
                 My.Computer.Keyboard.SendKeys("{F12}", True)
                 ' Append is False, so the file holds only the latest mode.
-                My.Computer.FileSystem.WriteAllText(jarFile, "WebMode", False)
+                My.Computer.FileSystem.WriteAllText(ioFile, "WebMode", False)
             Case "Photo"
                 Console.WriteLine("Pic")
-                My.Computer.FileSystem.WriteAllText(jarFile, "PicMode", False)
+                My.Computer.FileSystem.WriteAllText(ioFile, "PicMode", False)
             Case "Barcode"
                 Console.WriteLine("Barcode")
-                My.Computer.FileSystem.WriteAllText(jarFile, "BarCodeMode", False)
+                My.Computer.FileSystem.WriteAllText(ioFile, "BarCodeMode", False)
             Case "Paint"
 
                 Console.WriteLine(jarPath)
@@ -45,10 +45,10 @@ Public Class ConnecTied
                 ' PaintMode is written only afterwards. The jar is found by its full path beside
                 ' the program, whatever the current directory.
                 CreateObject("wscript.shell").RUN("java -jar """ + jarPath + """", 0, True)
-                My.Computer.FileSystem.WriteAllText(jarFile, "PaintMode", False)
+                My.Computer.FileSystem.WriteAllText(ioFile, "PaintMode", False)
             Case "Shopping"
                 Console.WriteLine("Shopping")
-                My.Computer.FileSystem.WriteAllText(jarFile, "ShopMode", False)
+                My.Computer.FileSystem.WriteAllText(ioFile, "ShopMode", False)
             Case Else
         End Select
 
