@@ -1,6 +1,6 @@
 Public Class ConnecTied
 
-    Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub ConnecTied_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
     End Sub
 
@@ -110,7 +110,7 @@ Public Class ConnecTied
         Label.Text = Center.AccessibleDescription
     End Sub
 
-    Private Sub RButton_Click(sender As Object, e As MouseEventArgs) Handles RButton.MouseUp
+    Private Sub RButton_MouseUp(sender As Object, e As MouseEventArgs) Handles RButton.MouseUp
 
 
     End Sub
