@@ -53,28 +53,28 @@ Public Class ConnecTied
         End Select
 
     End Sub
-    Private Property temp2 As String
-    Private Property temp As Image
+    Private Property tempDescription As String
+    Private Property tempImage As Image
     ''' <summary>
     ''' Rotates one step: Left goes to Center, Lup to Left, Rup to Lup, Right to Rup, Center to
     ''' Right. From the start, Photo becomes the center tile.
     ''' </summary>
     Private Sub LButton_Click(sender As Object, e As EventArgs) Handles LButton.Click
 
-        temp = Center.BackgroundImage
+        tempImage = Center.BackgroundImage
         Center.BackgroundImage = Left.BackgroundImage
         Left.BackgroundImage = Lup.BackgroundImage
         Lup.BackgroundImage = Rup.BackgroundImage
         Rup.BackgroundImage = Right.BackgroundImage
-        Right.BackgroundImage = temp
+        Right.BackgroundImage = tempImage
 
         ' Must use the same order as the images, or clicking Center runs a different tile's mode.
-        temp2 = Center.AccessibleDescription
+        tempDescription = Center.AccessibleDescription
         Center.AccessibleDescription = Left.AccessibleDescription
         Left.AccessibleDescription = Lup.AccessibleDescription
         Lup.AccessibleDescription = Rup.AccessibleDescription
         Rup.AccessibleDescription = Right.AccessibleDescription
-        Right.AccessibleDescription = temp2
+        Right.AccessibleDescription = tempDescription
 
         Label.Text = Center.AccessibleDescription
 
@@ -93,19 +93,19 @@ Public Class ConnecTied
     ''' </summary>
     Private Sub RButton_MouseClick(sender As Object, e As MouseEventArgs) Handles RButton.MouseClick
 
-        temp = Center.BackgroundImage
+        tempImage = Center.BackgroundImage
         Center.BackgroundImage = Right.BackgroundImage
         Right.BackgroundImage = Rup.BackgroundImage
         Rup.BackgroundImage = Lup.BackgroundImage
         Lup.BackgroundImage = Left.BackgroundImage
-        Left.BackgroundImage = temp
+        Left.BackgroundImage = tempImage
 
-        temp2 = Center.AccessibleDescription
+        tempDescription = Center.AccessibleDescription
         Center.AccessibleDescription = Right.AccessibleDescription
         Right.AccessibleDescription = Rup.AccessibleDescription
         Rup.AccessibleDescription = Lup.AccessibleDescription
         Lup.AccessibleDescription = Left.AccessibleDescription
-        Left.AccessibleDescription = temp2
+        Left.AccessibleDescription = tempDescription
 
         Label.Text = Center.AccessibleDescription
     End Sub
